@@ -36,12 +36,13 @@ Public Class Form1
     End Sub
 
     Sub list_load()
-        ListBox1.Items.Clear()
         Dim sr As StreamReader
         Dim s As String = String.Empty
         For Each f As String In Directory.GetFiles(fas, "*.mfs")
             s += f & Environment.NewLine
         Next
+        ' A missing folder throws above, before the shown list is cleared.
+        ListBox1.Items.Clear()
         TextBox1.Text = ""
         TextBox1.Text = s
         ' Removing the folder prefix leaves bare file names in the list. Opening and deleting add
@@ -134,10 +135,11 @@ Public Class Form1
     Private Sub 昨日の日程ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 昨日の日程ToolStripMenuItem.Click
         Try
             ' No folder is created here. If it is missing, list_load throws and the previous list
-            ' stays.
-            fas = My.Computer.FileSystem.CurrentDirectory & "\Date\" & System.DateTime.Today.AddDays(-1).ToString("yyyy-M-dd")
+            ' and title stay.
+            fas = yestuday
 
             list_load()
+            Me.Text = System.DateTime.Today.AddDays(-1).ToString("yyyy/M/dd")
         Catch ex As Exception
 
         End Try
