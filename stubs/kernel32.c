@@ -22,14 +22,11 @@ static void settle(char *s, size_t n)
     size_t i = 0;
     while (i < n) {
         unsigned char c = s[i];
-        size_t len = c < 0x80 ? 1 : c >= 0xF0 ? 4 : c >= 0xE0 ? 3 : c >= 0xC0 ? 2 : 0;
-        size_t k = 1;
-        while (len && k < len && i + k < n && (s[i + k] & 0xC0) == 0x80)
+        size_t len = c < 0x80 ? 1 : c >= 0xF0 ? 4 : c >= 0xE0 ? 3 : c >= 0xC0 ? 2 : 0, k = 1;
+        while (k < len && i + k < n && (s[i + k] & 0xC0) == 0x80)
             k++;
-        if (len == 0 || k < len) {
+        if (len == 0 || k < len)
             memset(s + i, ' ', k);
-            k = len == 0 ? 1 : k;
-        }
         i += k;
     }
 }
