@@ -117,10 +117,9 @@ int WritePrivateProfileStringA(char *app, char *key, char *string, char *file)
     const char *insert, *line, *line_end, *value, *value_end;
     size_t size;
     FILE *f;
-    int ok;
+    int ok = 0;
     text = load(path, &size);
     f = fopen(path, "wb");
-    ok = f != NULL;
     if (f) {
         if (find(text, app, key, &insert, &line, &line_end, &value, &value_end)) {
             fwrite(text, 1, line - text, f);

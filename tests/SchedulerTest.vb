@@ -31,12 +31,11 @@ Public MustInherit Class SchedulerTest
     End Function
 
     ''' <summary>An entry file and its body, as newsc leaves them.</summary>
-    Protected Function AddEntry(ByVal dayPath As String, ByVal name As String) As String
+    Protected Sub AddEntry(ByVal dayPath As String, ByVal name As String)
         Directory.CreateDirectory(dayPath)
         File.WriteAllText(Path.Combine(dayPath, name), "[seting]" & vbCrLf & "sub=" & name & vbCrLf)
         File.WriteAllText(Path.Combine(dayPath, name & ".mfd"), "本文")
-        Return name
-    End Function
+    End Sub
 
     ''' <summary>Form1's list as bare names (Mono keeps a separator before each).</summary>
     Protected Function Listed() As String()
