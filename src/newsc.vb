@@ -62,13 +62,15 @@ Public Class newsc
         End If
 
         ' All three keys go under section "seting" in one file named from the start time and
-        ' subject, e.g. "[09：30 ～] 会議.mfs".
-        Form1.IniFileWrite("seting", "day", TextBox1.Text, filedrc & "[" & Label5.Text & "：" & Label6.Text & " ～] " & TextBox2.Text & ".mfs")
-        Form1.IniFileWrite("seting", "time", TextBox4.Text & "～" & TextBox5.Text, filedrc & "[" & Label5.Text & "：" & Label6.Text & " ～] " & TextBox2.Text & ".mfs")
-        Form1.IniFileWrite("seting", "sub", TextBox2.Text, filedrc & "[" & Label5.Text & "：" & Label6.Text & " ～] " & TextBox2.Text & ".mfs")
+        ' subject, e.g. "[09：30 ～] 会議.mfs". Characters that a file name cannot hold, and the
+        ' "\" that these paths are built with, become "_" in the name.
+        Dim subname As String = String.Join("_", TextBox2.Text.Split(IO.Path.GetInvalidFileNameChars())).Replace("\", "_")
+        Form1.IniFileWrite("seting", "day", TextBox1.Text, filedrc & "[" & Label5.Text & "：" & Label6.Text & " ～] " & subname & ".mfs")
+        Form1.IniFileWrite("seting", "time", TextBox4.Text & "～" & TextBox5.Text, filedrc & "[" & Label5.Text & "：" & Label6.Text & " ～] " & subname & ".mfs")
+        Form1.IniFileWrite("seting", "sub", TextBox2.Text, filedrc & "[" & Label5.Text & "：" & Label6.Text & " ～] " & subname & ".mfs")
         ' The notes file is the settings file name plus ".mfd". It is overwritten, not appended,
         ' and uses the system's default ANSI encoding.
-        My.Computer.FileSystem.WriteAllText(filedrc & "[" & Label5.Text & "：" & Label6.Text & " ～] " & TextBox2.Text & ".mfs" & ".mfd", TextBox3.Text, False, System.Text.Encoding.Default)
+        My.Computer.FileSystem.WriteAllText(filedrc & "[" & Label5.Text & "：" & Label6.Text & " ～] " & subname & ".mfs" & ".mfd", TextBox3.Text, False, System.Text.Encoding.Default)
         DialogResult = Windows.Forms.DialogResult.OK
         Close()
     End Sub
@@ -79,11 +81,10 @@ Public Class newsc
 
     Private Sub TextBox4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox4.TextChanged
         Try
-            ' Splits the start time "HH:mm" into hour and minute, e.g. "09:30" gives "09" and
-            ' "30". Text shorter than three characters throws, and the labels keep their previous
-            ' values.
-            Label5.Text = TextBox4.Text.Remove(2)
-            Label6.Text = TextBox4.Text.Remove(0, 3)
+            ' Splits the start time "H:mm" at the colon into hour and minute, e.g. "09:30" gives
+            ' "09" and "30", "9:30" gives "9" and "30", and "9" gives "9" and "00".
+            Label5.Text = TextBox4.Text.Split(":"c)(0)
+            Label6.Text = (TextBox4.Text & ":00").Split(":"c)(1)
         Catch ex As Exception
 
         End Try

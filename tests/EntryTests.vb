@@ -11,15 +11,17 @@ Public Class EntryTests
                      File.ReadAllLines(entry))
         Assert.Equal("議題：予算" & vbCrLf & "場所：本社", File.ReadAllText(entry & ".mfd"))
         Assert.Equal({"[09：30 ～] 会議.mfs"}, Listed())
+        SaveEntry(Date.Today, "11:00", "資料/案\2", "")
+        Assert.Equal("資料/案\2", main.IniFileRead("seting", "sub", "", Path.Combine(DayFolder(Date.Today), "[11：00 ～] 資料_案_2.mfs")))
     End Sub
 
     <Fact>
-    Public Sub ShortStartTimeKeepsTheLastHourAndMinute()
+    Public Sub ShortStartTimeIsTheFullHour()
         Dim entry = Forms.newsc
         entry.TextBox4.Text = "09:30"
         entry.TextBox4.Text = "9"
-        Assert.Equal("09", entry.Label5.Text)
-        Assert.Equal("30", entry.Label6.Text)
+        Assert.Equal("9", entry.Label5.Text)
+        Assert.Equal("00", entry.Label6.Text)
     End Sub
 
     <Fact>
