@@ -133,15 +133,16 @@ Public Class Form1
     End Sub
 
     Private Sub 昨日の日程ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 昨日の日程ToolStripMenuItem.Click
+        Dim shown As String = fas
         Try
-            ' No folder is created here. If it is missing, list_load throws and the previous list
-            ' and title stay.
+            ' No folder is created here. If it is missing, list_load throws and the previous list,
+            ' title and folder stay.
             fas = yestuday
 
             list_load()
             Me.Text = System.DateTime.Today.AddDays(-1).ToString("yyyy/M/dd")
         Catch ex As Exception
-
+            fas = shown
         End Try
     End Sub
     Private Sub 明日の日程ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 明日の日程ToolStripMenuItem.Click
@@ -195,18 +196,18 @@ Public Class Form1
                         MessageBoxIcon.Exclamation)
             If result = Windows.Forms.DialogResult.Yes Then
                 Try
-                    ' The entry is deleted before its body. If either delete fails, list_load is
-                    ' skipped.
+                    ' The entry is deleted before its body. The list is reloaded even if a delete
+                    ' fails.
                     My.Computer.FileSystem.DeleteFile( _
                      fas & ListBox1.SelectedItem _
                     )
                     My.Computer.FileSystem.DeleteFile( _
                     fas & ListBox1.SelectedItem & ".mfd" _
                    )
-                    list_load()
                 Catch ex As Exception
 
                 End Try
+                list_load()
 
 
 

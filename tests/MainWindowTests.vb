@@ -51,6 +51,8 @@ Public Class MainWindowTests
         main.昨日の日程ToolStripMenuItem.PerformClick()
         Assert.Equal({"今日.mfs"}, Listed())
         Assert.Equal(Date.Today.ToString("yyyy/M/dd"), main.Text)
+        main.予定の再読み込みToolStripMenuItem.PerformClick()
+        Assert.Equal({"今日.mfs"}, Listed())
         Assert.False(Directory.Exists(DayFolder(Date.Today.AddDays(-1))))
     End Sub
 
