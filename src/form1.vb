@@ -6,7 +6,7 @@ Public Class Form1
     ''' </summary>
     Private today As String = My.Computer.FileSystem.CurrentDirectory & "\Date\" & System.DateTime.Today.ToString("yyyy-M-dd") & "\"
     Private nextday As String = My.Computer.FileSystem.CurrentDirectory & "\Date\" & System.DateTime.Today.AddDays(1).ToString("yyyy-M-dd") & "\"
-    Private yestuday As String = My.Computer.FileSystem.CurrentDirectory & "\Date\" & System.DateTime.Today.AddDays(-1).ToString("yyyy-M-dd") & "\"
+    Private yesterday As String = My.Computer.FileSystem.CurrentDirectory & "\Date\" & System.DateTime.Today.AddDays(-1).ToString("yyyy-M-dd") & "\"
     ''' <summary>
     ''' This is the folder currently shown. File paths are built by appending names straight onto
     ''' fas.
@@ -137,7 +137,7 @@ Public Class Form1
         Try
             ' No folder is created here. If it is missing, list_load throws and the previous list,
             ' title and folder stay.
-            fas = yestuday
+            fas = yesterday
 
             list_load()
             Me.Text = System.DateTime.Today.AddDays(-1).ToString("yyyy/M/dd")
