@@ -9,9 +9,9 @@ Public Class Form1
     Private yesterday As String = My.Computer.FileSystem.CurrentDirectory & "\Date\" & System.DateTime.Today.AddDays(-1).ToString("yyyy-M-dd") & "\"
     ''' <summary>
     ''' This is the folder currently shown. File paths are built by appending names straight onto
-    ''' fas.
+    ''' shownFolder.
     ''' </summary>
-    Public fas As String = today
+    Public shownFolder As String = today
 
 
     Declare Function WritePrivateProfileString Lib "KERNEL32.DLL" Alias "WritePrivateProfileStringA" _
@@ -38,7 +38,7 @@ Public Class Form1
     Sub list_load()
         Dim sr As StreamReader
         Dim s As String = String.Empty
-        For Each f As String In Directory.GetFiles(fas, "*.mfs")
+        For Each f As String In Directory.GetFiles(shownFolder, "*.mfs")
             s += f & Environment.NewLine
         Next
         ' A missing folder throws above, before the shown list is cleared.
@@ -46,14 +46,14 @@ Public Class Form1
         TextBox1.Text = ""
         TextBox1.Text = s
         ' Removing the folder prefix leaves bare file names in the list. Opening and deleting add
-        ' fas back in front.
-        TextBox1.Text = TextBox1.Text.Replace(fas, "")
+        ' shownFolder back in front.
+        TextBox1.Text = TextBox1.Text.Replace(shownFolder, "")
         ' The listing goes through list.txt in the day folder using the system default encoding,
         ' and is deleted afterwards. Its .txt extension keeps it out of the *.mfs listing.
-        My.Computer.FileSystem.WriteAllText(fas & "list.txt", _
+        My.Computer.FileSystem.WriteAllText(shownFolder & "list.txt", _
                     TextBox1.Text, False, System.Text.Encoding.Default)
 
-        Dim fileName As String = fas & "list.txt"
+        Dim fileName As String = shownFolder & "list.txt"
         sr = New System.IO.StreamReader( _
             fileName, System.Text.Encoding.Default)
 
@@ -69,7 +69,7 @@ Public Class Form1
         sr.Close()
         Try
             My.Computer.FileSystem.DeleteFile( _
-             fas & "list.txt" _
+             shownFolder & "list.txt" _
             )
         Catch ex As Exception
 
@@ -101,12 +101,12 @@ Public Class Form1
 
             ' Each .mfs entry is an INI file with keys day, sub and time under section "seting". A
             ' missing key reads as "".
-            Form2.TextBox1.Text = IniFileRead("seting", "day", "", fas & ListBox1.SelectedItem)
-            Form2.TextBox2.Text = IniFileRead("seting", "sub", "", fas & ListBox1.SelectedItem)
-            Form2.TextBox4.Text = IniFileRead("seting", "time", "", fas & ListBox1.SelectedItem)
+            Form2.TextBox1.Text = IniFileRead("seting", "day", "", shownFolder & ListBox1.SelectedItem)
+            Form2.TextBox2.Text = IniFileRead("seting", "sub", "", shownFolder & ListBox1.SelectedItem)
+            Form2.TextBox4.Text = IniFileRead("seting", "time", "", shownFolder & ListBox1.SelectedItem)
             ' The body is in the entry's name plus ".mfd". If it cannot be read, the Catch leaves
             ' Form2 unshown.
-            Form2.TextBox3.Text = My.Computer.FileSystem.ReadAllText(fas & ListBox1.SelectedItem & ".mfd", System.Text.Encoding.Default)
+            Form2.TextBox3.Text = My.Computer.FileSystem.ReadAllText(shownFolder & ListBox1.SelectedItem & ".mfd", System.Text.Encoding.Default)
             Form2.Text = Form2.TextBox2.Text
             Form2.Show()
             Form2.Activate()
@@ -117,15 +117,15 @@ Public Class Form1
 
     Private Sub 今日の日程ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 今日の日程ToolStripMenuItem.Click
 
-        fas = today
-        If My.Computer.FileSystem.DirectoryExists(fas) Then
+        shownFolder = today
+        If My.Computer.FileSystem.DirectoryExists(shownFolder) Then
 
         Else
 
             '今日の日付のフォルダーが存在しない場合
             'dateというフォルダがない場合はフォルダーを作成する 
             My.Computer.FileSystem.CreateDirectory( _
-                fas)
+                shownFolder)
         End If
 
         Me.Text = System.DateTime.Today.ToString("yyyy/M/dd")
@@ -133,33 +133,33 @@ Public Class Form1
     End Sub
 
     Private Sub 昨日の日程ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 昨日の日程ToolStripMenuItem.Click
-        Dim shown As String = fas
+        Dim previous As String = shownFolder
         Try
             ' No folder is created here. If it is missing, list_load throws and the previous list,
             ' title and folder stay.
-            fas = yesterday
+            shownFolder = yesterday
 
             list_load()
             Me.Text = System.DateTime.Today.AddDays(-1).ToString("yyyy/M/dd")
         Catch ex As Exception
-            fas = shown
+            shownFolder = previous
         End Try
     End Sub
     Private Sub 明日の日程ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 明日の日程ToolStripMenuItem.Click
-        fas = nextday
+        shownFolder = nextday
         If My.Computer.FileSystem.DirectoryExists(nextday) Then
-            fas = nextday
+            shownFolder = nextday
         Else
             ' If tomorrow's usual folder is missing, a folder in this other name format is used
             ' when it exists.
             If My.Computer.FileSystem.DirectoryExists(My.Computer.FileSystem.CurrentDirectory & "\Date\" & System.DateTime.Today.AddDays(1).ToString("yyyy-0MM-d") & "\") Then
-                fas = My.Computer.FileSystem.CurrentDirectory & "\Date\" & System.DateTime.Today.AddDays(1).ToString("yyyy-0MM-d") & "\"
+                shownFolder = My.Computer.FileSystem.CurrentDirectory & "\Date\" & System.DateTime.Today.AddDays(1).ToString("yyyy-0MM-d") & "\"
             Else
 
                 '明日の日付のフォルダーが存在しない場合
                 'dateというフォルダがない場合はフォルダーを作成する 
                 My.Computer.FileSystem.CreateDirectory( _
-                    fas)
+                    shownFolder)
 
             End If
 
@@ -199,10 +199,10 @@ Public Class Form1
                     ' The entry is deleted before its body. The list is reloaded even if a delete
                     ' fails.
                     My.Computer.FileSystem.DeleteFile( _
-                     fas & ListBox1.SelectedItem _
+                     shownFolder & ListBox1.SelectedItem _
                     )
                     My.Computer.FileSystem.DeleteFile( _
-                    fas & ListBox1.SelectedItem & ".mfd" _
+                    shownFolder & ListBox1.SelectedItem & ".mfd" _
                    )
                 Catch ex As Exception
 
