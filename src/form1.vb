@@ -58,11 +58,10 @@ Public Class Form1
             fileName, System.Text.Encoding.Default)
 
         'ファイルを1行ずつ読み込む
-        Dim line As String = String.Empty
-        Dim line2 As String
+        Dim line As String
         Do While sr.Peek() >= 0
-            line2 = sr.ReadLine()
-            ListBox1.Items.Add(line2)
+            line = sr.ReadLine()
+            ListBox1.Items.Add(line)
         Loop
 
         '閉じる
